@@ -1,0 +1,13 @@
+Public Class frmThang
+
+    Private Sub frmThang_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        CalendarCtr.DataSource = Dataset11
+        CalendarCtr.TableName = "appointments"
+        ' The single AppTime column supplies both the day and the time of each appointment.
+        CalendarCtr.DateMember = "AppTime"
+        CalendarCtr.TimeMember = "AppTime"
+        CalendarCtr.TextMember = "Reason"
+        CalendarCtr.DrawCalendar()
+        CalendarCtr.txtDay(7).Text = "7/7"
+    End Sub
+End Class
