@@ -262,8 +262,8 @@ Public Class Form1
 
             Dim contents As String = sr.ReadToEnd
             ' Environment.NewLine holds no regex metacharacters, so this splits on the literal
-            ' line break. A trailing newline adds one empty entry to the count.
-            Dim lines As String() = Regex.Split(contents, Environment.NewLine)
+            ' line break. A trailing newline is trimmed first, so it adds no empty entry.
+            Dim lines As String() = Regex.Split(contents.TrimEnd(), Environment.NewLine)
             Dim row As Integer = lines.Length
             sr.Close()
 
@@ -272,13 +272,12 @@ Public Class Form1
 
             'Random ngẫu nhiên để tạo tục ngữ
             Dim rnd As New Random
-            ' The result lies in 0 to row - 1. With 3 lines and a trailing newline, row is 4, and
-            ' index 3 runs past the last line.
+            ' The result lies in 0 to row - 1, the index of one of the file's lines.
             Dim dong1 As Integer = rnd.Next(row)
 
             Do
                 compTuNgu = tomaxac.ReadLine
-                ' Running past the last line gives Nothing and falls back to the default proverb.
+                ' An empty file gives Nothing and falls back to the default proverb.
                 If compTuNgu Is Nothing Then
                     strOut = "Có chí thì nên"
                     Exit Try
