@@ -23,6 +23,7 @@ Public Class UCCalendar
     Private ReadOnly lblThu(6) As Label
 
     Public Sub New()
+        SuspendLayout()
         Controls.AddRange(New Control() {lblThang, btnTruoc, btnSau})
         Dim tenThu() As String = {"CN", "T2", "T3", "T4", "T5", "T6", "T7"}
         For i As Integer = 0 To 6
@@ -33,10 +34,11 @@ Public Class UCCalendar
             txtDay(i) = New TextBox With {.Multiline = True, .ReadOnly = True}
             Controls.Add(txtDay(i))
         Next
+        ResumeLayout(False)
     End Sub
 
-    Protected Overrides Sub OnResize(ByVal e As EventArgs)
-        MyBase.OnResize(e)
+    Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+        MyBase.OnLayout(e)
         Const DONG As Integer = 25
         Dim w As Integer = ClientSize.Width \ 7
         Dim h As Integer = Math.Max(ClientSize.Height - 2 * DONG, 0) \ 6
