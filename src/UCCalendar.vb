@@ -58,7 +58,7 @@ Public Class UCCalendar
         Dim dau As New Date(SelectedDate.Year, SelectedDate.Month, 1)
         lblThang.Text = DoiSoThanhThangChu(dau.Month) & " " & dau.Year
         Dim lich As DataView = Nothing
-        If DataSource IsNot Nothing AndAlso DataSource.Tables.Contains(TableName) Then
+        If DataSource IsNot Nothing Then
             lich = New DataView(DataSource.Tables(TableName), "", TimeMember, DataViewRowState.CurrentRows)
         End If
         For i As Integer = 0 To 41
