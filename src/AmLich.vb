@@ -64,10 +64,11 @@ Module AmLich
         If thang > 12 Then thang -= 12
         Dim namAL As Integer = If(n < 3 AndAlso thang >= 11, nam, nam + 1)
 
-        info.NgayAL = jd - NgaySoc(k) + 1
+        Dim dauThang As Integer = NgaySoc(k)
+        info.NgayAL = jd - dauThang + 1
         info.ThangAL = thang
         info.ThangNhuan = (n = nhuan)
-        info.ThangThieu = (NgaySoc(k + 1) - NgaySoc(k) = 29)
+        info.ThangThieu = (NgaySoc(k + 1) - dauThang = 29)
 
         Dim canNgay As Integer = (jd + 9) Mod 10
         Dim chiNgay As Integer = (jd + 1) Mod 12
