@@ -111,8 +111,8 @@ Public Class Form1
         lblCanChiThang.Text = "T. " + info.CanChiThang
 
         Dim tomaudo As Boolean = False
-        ' tomaudo is passed ByRef to both calls, and TenNgay sets it only when a line matches. A
-        ' red flag from the solar holiday survives a lunar lookup that finds nothing.
+        ' tomaudo is passed ByRef to both calls. TenNgay sets it when a matching line is marked red
+        ' and never clears it, so a red solar holiday stays red whatever the lunar lookup finds.
         lblHoliday.Text = TenNgay(d.Day, d.Month, tomaudo)
         lblHolidayAL.Text = TenNgay(info.NgayAL, info.ThangAL, tomaudo, LaAmLich:=True)
 
@@ -280,11 +280,11 @@ Public Class Form1
                 ' An empty file gives Nothing and falls back to the default proverb.
                 If compTuNgu Is Nothing Then
                     strOut = "Có chí thì nên"
-                    Exit Try
+                    Exit Do
                 End If
                 If intCount = dong1 Then
                     strOut = compTuNgu
-                    Exit Try
+                    Exit Do
                 End If
                 intCount += 1
 
@@ -308,10 +308,11 @@ Public Class Form1
             ' The first line of dayname.txt is read and never matched, because the loop reads
             ' again before testing.
             compTomaXuan = tomaphong.ReadLine
-            ' A Nothing string compares equal to "" in VB, so the loop stops at a blank line or at
-            ' end of file.
+            ' A Nothing string compares equal to "" in VB, so the check after each read stops the
+            ' loop at a blank line or at end of file.
             While compTomaXuan <> ""
                 compTomaXuan = tomaphong.ReadLine
+                If compTomaXuan = "" Then Exit While
                 If LaAmLich = False Then
                     'DL
                     If XoaNullInt(compTomaXuan.Split(";")(0)) = Ngay AndAlso XoaNullInt(compTomaXuan.Split(";")(1)) = Thang Then
@@ -323,7 +324,7 @@ Public Class Form1
                     'AL
                     If XoaNullInt(compTomaXuan.Split(";")(3)) = Ngay AndAlso XoaNullInt(compTomaXuan.Split(";")(4)) = Thang Then
                         result = compTomaXuan.Split(";")(6)
-                        ToMauDo = (compTomaXuan.Split(";")(7) = "Y")
+                        ToMauDo = ToMauDo OrElse (compTomaXuan.Split(";")(7) = "Y")
                         Exit While
                     End If
                 End If

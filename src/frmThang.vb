@@ -8,6 +8,5 @@ Public Class frmThang
         CalendarCtr.TimeMember = "AppTime"
         CalendarCtr.TextMember = "Reason"
         CalendarCtr.DrawCalendar()
-        CalendarCtr.txtDay(7).Text = "7/7"
     End Sub
 End Class

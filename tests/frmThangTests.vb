@@ -6,6 +6,8 @@ Public Class frmThangTests
         Using f As Form1 = Form1Tests.MoForm1()
             f.LịchThángToolStripMenuItem.PerformClick()
             Using t As frmThang = Application.OpenForms.OfType(Of frmThang)().Single()
+                ' The form opens on the designer's month, August 2009; cell 7 shows 2 August as drawn.
+                Assert.Equal("2    12/6", t.CalendarCtr.txtDay(7).Text)
                 Dim hen As DataTable = t.Dataset11.Tables("appointments")
                 hen.Rows.Add(New Date(2009, 8, 22, 14, 0, 0), "Họp lớp")
                 hen.Rows.Add(New Date(2009, 8, 22, 9, 30, 0), "Khám răng")
