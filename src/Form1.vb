@@ -84,8 +84,8 @@ Public Class Form1
 
         ' This second lookup runs on every redraw, even though its result is read only by the
         ' check below.
-        Dim falseInfo As ThongTinNgay = Nothing
-        LayThongTin(ngay.AddYears(-1), falseInfo, ScriptControl1)
+        Dim lastYearInfo As ThongTinNgay = Nothing
+        LayThongTin(ngay.AddYears(-1), lastYearInfo, ScriptControl1)
 
         Dim builder As New StringBuilder("")
         builder.Append("  Tiết: " + info.Tiet)
@@ -102,7 +102,7 @@ Public Class Form1
         ' gives 12 - 1 = 11), the year name comes from the lookup for the same date one year
         ' earlier.
         If info.ThangAL - ngay.Month > 5 Then
-            lblNamAL.Text = falseInfo.CanChiNam
+            lblNamAL.Text = lastYearInfo.CanChiNam
         End If
         lblNgayAL.Text = info.NgayAL.ToString
         ' " N" is added when ThangNhuan is set. " (T)" or " (Đ)" follows ThangThieu.
@@ -123,13 +123,13 @@ Public Class Form1
         NotifyIcon1.Text = "RenvaTra " + ngay.ToString("dd/MM/yyyy")
         Dim mauden As Color = Color.Black
         Dim maudo As Color = Color.Red
-        Dim maphong As Color = Color.DeepPink
+        Dim mauhong As Color = Color.DeepPink
         Dim mau As Color
         Select Case ngay.DayOfWeek
             Case DayOfWeek.Sunday
                 mau = maudo
             Case DayOfWeek.Saturday
-                mau = maphong
+                mau = mauhong
             Case Else
                 mau = mauden
         End Select
@@ -253,7 +253,7 @@ Public Class Form1
 
     Private Function CreateText() As String
         Dim strOut As String
-        Dim compTuNgu As String = "Có chí thì nên"
+        Dim tucNgu As String = "Có chí thì nên"
 
         Try
             ' The file is read twice. This pass only counts lines so the random index stays in
@@ -264,37 +264,37 @@ Public Class Form1
             ' Environment.NewLine holds no regex metacharacters, so this splits on the literal
             ' line break. A trailing newline is trimmed first, so it adds no empty entry.
             Dim lines As String() = Regex.Split(contents.TrimEnd(), Environment.NewLine)
-            Dim row As Integer = lines.Length
+            Dim rowCount As Integer = lines.Length
             sr.Close()
 
-            Dim tomaxac As StreamReader = System.IO.File.OpenText(String.Concat(GetPath, "\proverb.txt"))
+            Dim reader As StreamReader = System.IO.File.OpenText(String.Concat(GetPath, "\proverb.txt"))
             Dim intCount As Integer = 0
 
             'Random ngẫu nhiên để tạo tục ngữ
             Dim rnd As New Random
-            ' The result lies in 0 to row - 1, the index of one of the file's lines.
-            Dim dong1 As Integer = rnd.Next(row)
+            ' The result lies in 0 to rowCount - 1, the index of one of the file's lines.
+            Dim chosenRow As Integer = rnd.Next(rowCount)
 
             Do
-                compTuNgu = tomaxac.ReadLine
+                tucNgu = reader.ReadLine
                 ' An empty file gives Nothing and falls back to the default proverb.
-                If compTuNgu Is Nothing Then
+                If tucNgu Is Nothing Then
                     strOut = "Có chí thì nên"
                     Exit Do
                 End If
-                If intCount = dong1 Then
-                    strOut = compTuNgu
+                If intCount = chosenRow Then
+                    strOut = tucNgu
                     Exit Do
                 End If
                 intCount += 1
 
             Loop
 
-            tomaxac.Close()
+            reader.Close()
 
         Catch e As System.Exception
             ' On failure the result is the default text or the last line read before the error.
-            strOut = compTuNgu
+            strOut = tucNgu
         End Try
         Return strOut
     End Function
@@ -303,34 +303,34 @@ Public Class Form1
     Private Function TenNgay(ByVal Ngay As Integer, ByVal Thang As Integer, ByRef ToMauDo As Boolean, Optional ByVal LaAmLich As Boolean = False) As String
         Dim result As String = ""
         Try
-            Dim tomaphong As StreamReader = System.IO.File.OpenText(String.Concat(GetPath, "\dayname.txt"))
-            Dim compTomaXuan As String
+            Dim reader As StreamReader = System.IO.File.OpenText(String.Concat(GetPath, "\dayname.txt"))
+            Dim line As String
             ' The first line of dayname.txt is read and never matched, because the loop reads
             ' again before testing.
-            compTomaXuan = tomaphong.ReadLine
+            line = reader.ReadLine
             ' A Nothing string compares equal to "" in VB, so the check after each read stops the
             ' loop at a blank line or at end of file.
-            While compTomaXuan <> ""
-                compTomaXuan = tomaphong.ReadLine
-                If compTomaXuan = "" Then Exit While
+            While line <> ""
+                line = reader.ReadLine
+                If line = "" Then Exit While
                 If LaAmLich = False Then
                     'DL
-                    If XoaNullInt(compTomaXuan.Split(";")(0)) = Ngay AndAlso XoaNullInt(compTomaXuan.Split(";")(1)) = Thang Then
-                        result = compTomaXuan.Split(";")(6)
-                        ToMauDo = (compTomaXuan.Split(";")(7) = "Y")
+                    If XoaNullInt(line.Split(";")(0)) = Ngay AndAlso XoaNullInt(line.Split(";")(1)) = Thang Then
+                        result = line.Split(";")(6)
+                        ToMauDo = (line.Split(";")(7) = "Y")
                         Exit While
                     End If
                 Else
                     'AL
-                    If XoaNullInt(compTomaXuan.Split(";")(3)) = Ngay AndAlso XoaNullInt(compTomaXuan.Split(";")(4)) = Thang Then
-                        result = compTomaXuan.Split(";")(6)
-                        ToMauDo = ToMauDo OrElse (compTomaXuan.Split(";")(7) = "Y")
+                    If XoaNullInt(line.Split(";")(3)) = Ngay AndAlso XoaNullInt(line.Split(";")(4)) = Thang Then
+                        result = line.Split(";")(6)
+                        ToMauDo = ToMauDo OrElse (line.Split(";")(7) = "Y")
                         Exit While
                     End If
                 End If
 
             End While
-            tomaphong.Close()
+            reader.Close()
         Catch ex As Exception
             Return result
         End Try
