@@ -57,8 +57,7 @@ Public Class Form1
 
         ' This sets the picker before the explicit redraw, so the picker and the shown day agree.
         DateTimePicker1.Value = DateTime.Now
-        Dim a As Date = DateTimePicker1.Value
-        HienThi(a)
+        HienThi(DateTimePicker1.Value)
     End Sub
 
  
@@ -68,9 +67,7 @@ Public Class Form1
         NotifyIcon1.Visible = True
     End Sub
 
-    Private Sub HienThi(ByVal d As Date)
-        Dim ngay As Date = d
-
+    Private Sub HienThi(ByVal ngay As Date)
         lblTucNgu.Text = CreateText()
         lblNamDL.Text = ngay.Year
         lblThuAnh.Text = ngay.ToString("dddd").ToUpper
@@ -113,7 +110,7 @@ Public Class Form1
         Dim tomaudo As Boolean = False
         ' tomaudo is passed ByRef to both calls. TenNgay sets it when a matching line is marked red
         ' and never clears it, so a red solar holiday stays red whatever the lunar lookup finds.
-        lblHoliday.Text = TenNgay(d.Day, d.Month, tomaudo)
+        lblHoliday.Text = TenNgay(ngay.Day, ngay.Month, tomaudo)
         lblHolidayAL.Text = TenNgay(info.NgayAL, info.ThangAL, tomaudo, LaAmLich:=True)
 
         DateTimePicker1.Select()
@@ -267,7 +264,7 @@ Public Class Form1
             Dim rowCount As Integer = lines.Length
             sr.Close()
 
-            Dim reader As StreamReader = System.IO.File.OpenText(String.Concat(GetPath, "\proverb.txt"))
+            Dim reader As StreamReader = File.OpenText(GetPath() & "\proverb.txt")
             Dim intCount As Integer = 0
 
             'Random ngẫu nhiên để tạo tục ngữ
@@ -303,7 +300,7 @@ Public Class Form1
     Private Function TenNgay(ByVal Ngay As Integer, ByVal Thang As Integer, ByRef ToMauDo As Boolean, Optional ByVal LaAmLich As Boolean = False) As String
         Dim result As String = ""
         Try
-            Dim reader As StreamReader = System.IO.File.OpenText(String.Concat(GetPath, "\dayname.txt"))
+            Dim reader As StreamReader = File.OpenText(GetPath() & "\dayname.txt")
             Dim line As String
             ' The first line of dayname.txt is read and never matched, because the loop reads
             ' again before testing.
