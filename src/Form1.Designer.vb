@@ -26,7 +26,7 @@ Partial Class Form1
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.NotifyIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.Task1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.KhởiĐộngToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.LịchThángToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ĐóngToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TácGiảToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -81,15 +81,15 @@ Partial Class Form1
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Task1ToolStripMenuItem, Me.LịchThángToolStripMenuItem, Me.ĐóngToolStripMenuItem, Me.TácGiảToolStripMenuItem, Me.ExitToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.KhởiĐộngToolStripMenuItem, Me.LịchThángToolStripMenuItem, Me.ĐóngToolStripMenuItem, Me.TácGiảToolStripMenuItem, Me.ExitToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(135, 114)
         '
-        'Task1ToolStripMenuItem
+        'KhởiĐộngToolStripMenuItem
         '
-        Me.Task1ToolStripMenuItem.Name = "Task1ToolStripMenuItem"
-        Me.Task1ToolStripMenuItem.Size = New System.Drawing.Size(134, 22)
-        Me.Task1ToolStripMenuItem.Text = "K&hởi động"
+        Me.KhởiĐộngToolStripMenuItem.Name = "KhởiĐộngToolStripMenuItem"
+        Me.KhởiĐộngToolStripMenuItem.Size = New System.Drawing.Size(134, 22)
+        Me.KhởiĐộngToolStripMenuItem.Text = "K&hởi động"
         '
         'LịchThángToolStripMenuItem
         '
@@ -469,7 +469,7 @@ Partial Class Form1
     End Sub
     Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents Task1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KhởiĐộngToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel

@@ -8,7 +8,7 @@ Public Class Form1
     ''' The tray menu's start item and the hidden Button1 share this handler. Both only show the
     ''' form again.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Task1ToolStripMenuItem.Click, Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KhởiĐộngToolStripMenuItem.Click, Button1.Click
         Me.Visible = True
     End Sub
 
@@ -159,7 +159,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Label2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblThuAnh.Click
+    Private Sub lblThuAnh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblThuAnh.Click
 
     End Sub
 
