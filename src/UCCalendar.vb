@@ -67,15 +67,15 @@ Public Class UCCalendar
             If ngay.Month <> dau.Month Then Continue For
             Dim info As ThongTinNgay = Nothing
             LayThongTin(ngay, info, Nothing)
-            Dim o As New StringBuilder(ngay.Day & "    " & info.NgayAL & "/" & info.ThangAL)
+            Dim noiDung As New StringBuilder(ngay.Day & "    " & info.NgayAL & "/" & info.ThangAL)
             If lich IsNot Nothing Then
                 For Each hen As DataRowView In lich
                     If CDate(hen(DateMember)).Date = ngay Then
-                        o.AppendLine().Append(CDate(hen(TimeMember)).ToString("HH:mm") & " " & hen(TextMember).ToString())
+                        noiDung.AppendLine().Append(CDate(hen(TimeMember)).ToString("HH:mm") & " " & hen(TextMember).ToString())
                     End If
                 Next
             End If
-            txtDay(i).Text = o.ToString()
+            txtDay(i).Text = noiDung.ToString()
         Next
     End Sub
 

@@ -15,18 +15,18 @@ Public Class frmThangTests
                 t.CalendarCtr.DrawCalendar()
 
                 ' 1 Aug 2009 is a Saturday: the cells before it are empty.
-                Dim o As TextBox() = t.CalendarCtr.txtDay
-                Assert.Equal("", o(5).Text)
-                Assert.Equal("1    11/6", o(6).Text)
-                Assert.Equal(String.Join(Environment.NewLine, "22    3/7", "09:30 Khám răng", "14:00 Họp lớp"), o(27).Text)
-                Assert.Equal(String.Join(Environment.NewLine, "3    13/6", "07:05 Đi học"), o(8).Text)
-                Assert.Equal("", o(37).Text)
+                Dim oNgay As TextBox() = t.CalendarCtr.txtDay
+                Assert.Equal("", oNgay(5).Text)
+                Assert.Equal("1    11/6", oNgay(6).Text)
+                Assert.Equal(String.Join(Environment.NewLine, "22    3/7", "09:30 Khám răng", "14:00 Họp lớp"), oNgay(27).Text)
+                Assert.Equal(String.Join(Environment.NewLine, "3    13/6", "07:05 Đi học"), oNgay(8).Text)
+                Assert.Equal("", oNgay(37).Text)
 
                 t.CalendarCtr.btnSau.PerformClick()
-                Assert.Equal("1    13/7", o(2).Text)
-                Assert.Equal("", o(1).Text)
+                Assert.Equal("1    13/7", oNgay(2).Text)
+                Assert.Equal("", oNgay(1).Text)
                 t.CalendarCtr.btnTruoc.PerformClick()
-                Assert.StartsWith("22    3/7" + Environment.NewLine, o(27).Text)
+                Assert.StartsWith("22    3/7" + Environment.NewLine, oNgay(27).Text)
             End Using
         End Using
     End Sub
